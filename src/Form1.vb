@@ -74,6 +74,8 @@ Friend Class Form1
     Private Sub App_Exit(sender As Object, e As ComponenTmodel.CancelEventArgs) Handles MyClass.Closing
         Try
             Dim confpath As String = My.Application.Info.DirectoryPath + "\conf.txt"
+            ' Leave the maximized or minimized state first so the normal bounds are saved.
+            Me.WindowState = FormWindowState.Normal
             Dim wsize As String = Me.Size.Width & "," & Me.Size.Height
             Dim wpos As String = Me.DesktopLocation.X & "," & Me.DesktopLocation.Y
             Dim ontop As String
