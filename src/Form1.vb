@@ -71,7 +71,7 @@ Friend Class Form1
         End Try
 
     End Sub
-    Private Sub App_Exit(sender As Object, e As ComponenTmodel.CancelEventArgs) Handles MyClass.Closing
+    Private Sub App_Exit(sender As Object, e As ComponentModel.CancelEventArgs) Handles MyClass.Closing
         Try
             Dim confpath As String = My.Application.Info.DirectoryPath + "\conf.txt"
             ' Leave the maximized or minimized state first so the normal bounds are saved.
