@@ -31,7 +31,7 @@ Friend Class Form1
             If My.Computer.FileSystem.FileExists(confpath) Then
                 ' Encoding.Default must match the encoding used by both writes.
                 Dim cont As String = My.Computer.FileSystem.ReadAllText(confpath, System.Text.Encoding.Default)
-                Dim filever As String = cont.Split(vbCrLf)(0)
+                Dim WindowSize As String = cont.Split(vbCrLf)(0)
                 Dim WindowLo As String = cont.Split(vbCrLf)(1)
                 Dim ontop As Integer = Integer.Parse(cont.Split(vbCrLf)(2))
                 Try
@@ -47,10 +47,10 @@ Friend Class Form1
                 End Try
                 Dim WinPosX As Integer = WindowLo.Split(",")(0)
                 Dim WinPosY As Integer = WindowLo.Split(",")(1)
-                ' The first line of conf.txt holds the window size and the second the position,
-                ' despite the variable names; App_Exit writes them in that order.
-                Dim WinSizeX As Integer = filever.Split(",")(0)
-                Dim WinSizeY As Integer = filever.Split(",")(1)
+                ' The first line of conf.txt holds the window size and the second the position;
+                ' App_Exit writes them in that order.
+                Dim WinSizeX As Integer = WindowSize.Split(",")(0)
+                Dim WinSizeY As Integer = WindowSize.Split(",")(1)
                 ' Only negative values fall back to the defaults, so a window on a monitor left of
                 ' or above the primary one reopens at 100,100.
                 If WinPosX < 0 Or WinPosY < 0 Then
