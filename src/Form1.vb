@@ -12,7 +12,7 @@ Friend Class Form1
     End Sub
 
     Private Sub バージョン情報ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles バージョン情報ToolStripMenuItem.Click
-        MessageBox.Show("超！A&G+Player Ver3.0b1(ベータ版)" & vbCrLf & "(c) rallenia")
+        MessageBox.Show("超！A&G+Player Ver" & softver & vbCrLf & "(c) rallenia")
     End Sub
 
     Private Sub 更新確認ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 更新確認ToolStripMenuItem.Click
@@ -25,7 +25,7 @@ Friend Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim confpath As String = My.Application.Info.DirectoryPath + "\conf.txt"
-        VerinfoToolStripMenuItem.Text = "超！A&G+Player Ver3.0b1(ベータ版)" + vbCrLf + "(c) rallenia"
+        VerinfoToolStripMenuItem.Text = "超！A&G+Player Ver" + softver + vbCrLf + "(c) rallenia"
 
         Try
             If My.Computer.FileSystem.FileExists(confpath) Then
